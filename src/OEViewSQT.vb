@@ -189,10 +189,11 @@ Public Class OEViewSQT
         DataGridView1.ReadOnly = True
         DataGridView1.SelectionMode = DataGridViewSelectionMode.CellSelect
 
-        On Error Resume Next
         ' Compute sums over every row of dtTable. For rows with Qty 3 and 5, tqty shows 8. The
-        ' amount total is NetAmnt, not Amount. An error from an empty or failed result is skipped,
-        ' and the boxes keep their old text.
+        ' amount total is NetAmnt, not Amount. An empty or failed result leaves both boxes blank.
+        tqty.Text = ""
+        tamount.Text = ""
+        On Error Resume Next
         tqty.Text = dtTable.Compute("sum(qty)", "")
         tamount.Text = dtTable.Compute("sum(netamnt)", "")
         On Error GoTo 0
@@ -233,9 +234,8 @@ Public Class OEViewSQT
         End If
 
         Dim icRepDtl As Object
-        ' The mode is read again from the combo at print time. It must still match the mode
-        ' dtTable was fetched with, or the report gets the wrong columns.
-        If Len(Trim(detail_summary.Text)) <= 0 Or UCase(Trim(detail_summary.Text)) = "DETAIL" Then
+        ' The report follows the rows that were fetched: only the detail query returns TranNo.
+        If dtTable.Columns.Contains("TranNo") Then
             icRepDtl = New icprntsqtd
         Else
             icRepDtl = New icprntsqts
@@ -245,9 +245,8 @@ Public Class OEViewSQT
         ' The parameter positions 0 to 3 must follow the parameter order in both report classes.
         icRepDtl.SetParameterValue(0, sCompName)
         icRepDtl.SetParameterValue(1, sMenudesc)
-        ' The period text comes from the pickers as they are now, which may differ from the range
-        ' that was fetched.
-        icRepDtl.SetParameterValue(2, "For the Period " & Format(datefm.Value, "dd MMM, yyyy") & " - " & Format(dateto.Value, "dd MMM, yyyy"))
+        ' The period text is the range that was fetched.
+        icRepDtl.SetParameterValue(2, "For the Period " & Format(mdatefm, "dd MMM, yyyy") & " - " & Format(mdateto, "dd MMM, yyyy"))
         icRepDtl.SetParameterValue(3, "UserId: " & sUserId)
 
         Me.Cursor = Cursors.Default

@@ -25,7 +25,7 @@ Module Tests
     End Sub
 
     ' Sends keys to the focused control and waits while the message loop handles them.
-    Private Async Function Keys(ByVal sKeys As String) As Task
+    Private Async Function SendAndWait(ByVal sKeys As String) As Task
         SendKeys.Send(sKeys)
         Await Task.Delay(300)
     End Function
@@ -183,26 +183,26 @@ Module Tests
         Check(f.itemcdfm.Text = "ITM2" And listed = "ITM1,ITM2", "picked: " & f.itemcdfm.Text & " of " & listed)
         f.itemcdfm.Text = "ITM"
         Answer("")
-        Press(f.itemcdfm, Windows.Forms.Keys.F2)
+        Press(f.itemcdfm, Keys.F2)
         Check(f.itemcdfm.Text = "ITM", "cancelled: " & f.itemcdfm.Text)
     End Sub
 
     Public Sub LookUpCustomer()
         Dim f As OEViewSQT = Listing()
         Answer("C002")
-        Press(f.corrcode, Windows.Forms.Keys.F2)
+        Press(f.corrcode, Keys.F2)
         Check(f.corrcode.Text = "C002" And listed = "C001,C002", "picked: " & f.corrcode.Text & " of " & listed)
     End Sub
 
     Public Async Function EnterMovesOn() As Task
         Dim f As OEViewSQT = Listing()
         f.itemcdfm.Focus()
-        Await Keys("{ENTER}")
+        Await SendAndWait("{ENTER}")
         Check(f.ActiveControl Is f.datefm, "Enter in Item Code: " & f.ActiveControl.Name)
-        Await Keys("{ENTER}")
+        Await SendAndWait("{ENTER}")
         Check(f.ActiveControl Is f.dateto, "Enter in a date picker: " & f.ActiveControl.Name)
         f.projdesc.Focus()
-        Await Keys("{ENTER}")
+        Await SendAndWait("{ENTER}")
         Check(f.ActiveControl Is f.all_open_close, "Enter in Project: " & f.ActiveControl.Name)
     End Function
 

@@ -256,11 +256,12 @@ Public Class OEViewSQT
         With rptF
             .CrystalReportViewer1.ReportSource = icRepDtl
             ' A destout of 1 previews the report. Any other value prints it without showing the
-            ' viewer.
+            ' viewer, which is then disposed.
             If destout = 1 Then
                 .Show()
             Else
                 .CrystalReportViewer1.PrintReport()
+                .Dispose()
             End If
 
         End With

@@ -18,7 +18,7 @@ Public Class OEViewSQT
         Dim pKeyCode As Keys = CType(msg.WParam.ToInt32(), Keys)
         Select Case pKeyCode
             Case Keys.Enter
-                Select Case Me.ActiveControl.GetType().Name.Trim().ToString().ToUpper()
+                Select Case Me.ActiveControl.GetType().Name.Trim().ToUpper()
                     Case "TextBox".ToUpper()
                         SendKeys.Send("{tab}")
                         Return True
@@ -61,8 +61,8 @@ Public Class OEViewSQT
         End If
         On Error GoTo 0
 
-        datefm.Value = CDate(Format(mdatefm, sDtFormatMMM).ToString)
-        dateto.Value = CDate(Format(mdateto, sDtFormatMMM).ToString)
+        datefm.Value = CDate(Format(mdatefm, sDtFormatMMM))
+        dateto.Value = CDate(Format(mdateto, sDtFormatMMM))
 
 
         ' binding project
@@ -85,8 +85,8 @@ Public Class OEViewSQT
     End Sub
     Private Sub cmdShowReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdShowReport.Click
 
-        mdatefm = CDate(Format(datefm.Value, sDtFormatMMM).ToString)
-        mdateto = CDate(Format(dateto.Value, sDtFormatMMM).ToString)
+        mdatefm = CDate(Format(datefm.Value, sDtFormatMMM))
+        mdateto = CDate(Format(dateto.Value, sDtFormatMMM))
         On Error Resume Next
         ' The dates are saved in sDtQuery format, the same text used in the SQL and read back by
         ' CDate on load. A write failure is ignored.
@@ -182,7 +182,6 @@ Public Class OEViewSQT
             mQuery = mQuery & "group by a.vochtype,a.vochno,a.vochdate,a.corrcode,c.acctdesc,a.entruser,a.sordno "
             mQuery = mQuery & "order by a.vochdate,a.vochtype,a.vochno,a.corrcode "
         End If
-        dtTable = New DataTable("RptTable")
         dtTable = getdataseq(DBFunctions.dsnCompType, DBFunctions.dsnCompStr, mQuery)
 
         DataGridView1.DataSource = dtTable.DefaultView
@@ -286,8 +285,8 @@ Public Class OEViewSQT
         On Error Resume Next
         With Me.DataGridView1
             ' The column names must match the VochType and Vochno aliases in both queries.
-            vVochtype = (.Rows(e.RowIndex).Cells("VochType").Value)
-            vVochno = (.Rows(e.RowIndex).Cells("vochno").Value)
+            vVochtype = .Rows(e.RowIndex).Cells("VochType").Value
+            vVochno = .Rows(e.RowIndex).Cells("vochno").Value
         End With
 
         ShowSourceDoc(sBranCode, vVochtype, vVochno)
